@@ -128,8 +128,9 @@ Public Class Form1
 
 
             'ファイルオープン
-            Dim fs As New System.IO.FileStream(SFD.FileName, IO.FileMode.Create, IO.FileAccess.Write)
+            Dim fs As System.IO.FileStream = Nothing
             Try
+                fs = New System.IO.FileStream(SFD.FileName, IO.FileMode.Create, IO.FileAccess.Write)
                 If RadioButton_pc98.Checked = True Then
                     ' Only 4096 bytes are written. VB array bounds are inclusive, so Hds_Header
                     ' has 4097 elements and the last one is never written. Only .hdi gets this
@@ -157,18 +158,18 @@ Public Class Form1
                 End If
 
             Finally
+                ' The window comes back first, as closing the file can fail too when it flushes.
+                Me.Text = "変換番長Pro HDDイメージファイル作成ツール"
+                Button_FileMake.Text = "イメージファイル作成(&F)"
+                Button_FileMake.Enabled = True
+
+                Button_END.Enabled = True
+
                 'ファイルを閉じる
                 If fs IsNot Nothing Then
                     CType(fs, IDisposable).Dispose()
                 End If
             End Try
-
-
-            Me.Text = "変換番長Pro HDDイメージファイル作成ツール"
-            Button_FileMake.Text = "イメージファイル作成(&F)"
-            Button_FileMake.Enabled = True
-
-            Button_END.Enabled = True
 
         End If
     End Sub
@@ -387,7 +388,7 @@ Public Class Form1
         Else
             ComboBox_HeadNum.SelectedIndex = 14
             ComboBox_SecCnt.SelectedIndex = 62
-            TextBox_CylinderNum.Text = 16386
+            TextBox_CylinderNum.Text = 16384
         End If
 
         ByteCalculate()

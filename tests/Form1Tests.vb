@@ -30,8 +30,8 @@ Public Class Form1Tests
     End Sub
 
     ' Clicks Button_FileMake and, from a timer, answers the save dialog: keeps the proposed name,
-    ' types a path in the test's folder and presses the dialog's Save button.
-    Private Function MakeImage(fileName As String) As String
+    ' types a path in the test's folder, presses the dialog's Save button and then runs afterSave.
+    Private Function MakeImage(fileName As String, Optional afterSave As Action = Nothing) As String
         IO.Directory.CreateDirectory(folder)
         Dim proposed As String = Nothing
         Dim timer As New Timer With {.Interval = 100}
@@ -44,6 +44,7 @@ Public Class Form1Tests
                 proposed = nameBox.Text
                 nameBox.Text = IO.Path.Combine(folder, fileName)
                 dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                afterSave?.Invoke()
             End Sub
         timer.Start()
         Find(Of Button)("Button_FileMake").PerformClick()
@@ -103,7 +104,7 @@ Public Class Form1Tests
             {"Button7", "15-63-1024 967,680", "15-63-2048 1,935,360"},
             {"Button8", "15-63-2048 1,935,360", "15-63-4096 3,870,720"},
             {"Button9", "15-63-4096 3,870,720", "15-63-8192 7,741,440"},
-            {"Button10", "15-63-8192 7,741,440", "15-63-16386 15,484,770"}}
+            {"Button10", "15-63-8192 7,741,440", "15-63-16384 15,482,880"}}
         For row = 0 To presets.GetUpperBound(0)
             For column = 1 To 2
                 Find(Of RadioButton)(If(column = 1, "RadioButton_512", "RadioButton_256")).Checked = True
@@ -113,7 +114,7 @@ Public Class Form1Tests
                              Find(Of TextBox)("TextBox_CylinderNum").Text & " " & Find(Of Label)("Label_SectorNum").Text)
             Next
         Next
-        Assert.Equal("15,484,770 / 3,964,101,120 (3780MB)", Totals())
+        Assert.Equal("15,482,880 / 3,963,617,280 (3780MB)", Totals())
     End Sub
 
     <Fact>
@@ -145,6 +146,17 @@ Public Class Form1Tests
         Assert.False(form.IsDisposed)
         Assert.True(Find(Of Button)("Button_FileMake").Enabled)
         Assert.Equal("イメージファイル作成(&F)", Find(Of Button)("Button_FileMake").Text)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedWriteGivesTheButtonsAndTheCloseBack()
+        ' The folder goes once the path is chosen, as a removed drive does.
+        Assert.ThrowsAny(Of IO.IOException)(Function() MakeImage("image.hdi", Sub() IO.Directory.Delete(folder)))
+        Assert.True(Find(Of Button)("Button_FileMake").Enabled)
+        Assert.True(Find(Of Button)("Button_END").Enabled)
+        Assert.Equal(Title, form.Text)
+        form.Close()
+        Assert.True(form.IsDisposed)
     End Sub
 
     <Fact>
