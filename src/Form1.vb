@@ -1,5 +1,5 @@
 Public Class Form1
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button_FileMake.Click
+    Private Sub Button_FileMake_Click(sender As Object, e As EventArgs) Handles Button_FileMake.Click
         Dim filename As String
         If RadioButton_SCSI.Checked = True Then
             filename = "[scsi"
@@ -280,9 +280,9 @@ Public Class Form1
         Label_ByteNum.Text = size.ToString("#,##0")
         Label_ByteNum.Text = Label_ByteNum.Text & " (" & Int(size / 1048576).ToString & "MB)"
 
-        ' glByteNum keeps the unformatted byte count that Button1_Click reads with Long.Parse.
-        ' Label_ByteNum has separators and an MB suffix and cannot be parsed. glByteNum sits at x
-        ' = 607, outside the 582-pixel client area.
+        ' glByteNum keeps the unformatted byte count that Button_FileMake_Click reads with
+        ' Long.Parse. Label_ByteNum has separators and an MB suffix and cannot be parsed. glByteNum
+        ' sits at x = 607, outside the 582-pixel client area.
         glByteNum.Text = size.ToString
 
 
@@ -413,7 +413,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button_END.Click
+    Private Sub Button_END_Click(sender As Object, e As EventArgs) Handles Button_END.Click
         Application.Exit()
     End Sub
 
