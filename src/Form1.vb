@@ -76,42 +76,42 @@ Public Class Form1
 
 
             'ヘッダーデータの作成
-            Dim Hds_Header(4096) As Byte
+            Dim Hdi_Header(4096) As Byte
             If RadioButton_pc98.Checked = True Then
-                Hds_Header(9) = &H10    'C,2
+                Hdi_Header(9) = &H10    'C,2
 
                 ' Bytes 12 to 15 hold the image size as a 32-bit little-endian value. Sizes of
                 ' 4,294,967,296 (2^32) bytes or more do not fit, so all four bytes are set to FF.
                 ' The 20M preset gives 21,411,840 = 0x0146B800, which is stored as 00 B8 46 01.
                 If Long.Parse(glByteNum.Text) < 4294967296 Then
-                    Hds_Header(12) = Long.Parse(glByteNum.Text) Mod 256
-                    Hds_Header(13) = Int(Long.Parse(glByteNum.Text) / 256) Mod 256
-                    Hds_Header(14) = Int(Long.Parse(glByteNum.Text) / 65536) Mod 256
-                    Hds_Header(15) = Int(Long.Parse(glByteNum.Text) / 16777216) Mod 256
+                    Hdi_Header(12) = Long.Parse(glByteNum.Text) Mod 256
+                    Hdi_Header(13) = Int(Long.Parse(glByteNum.Text) / 256) Mod 256
+                    Hdi_Header(14) = Int(Long.Parse(glByteNum.Text) / 65536) Mod 256
+                    Hdi_Header(15) = Int(Long.Parse(glByteNum.Text) / 16777216) Mod 256
                 Else
-                    Hds_Header(12) = &HFF
-                    Hds_Header(13) = &HFF
-                    Hds_Header(14) = &HFF
-                    Hds_Header(15) = &HFF
+                    Hdi_Header(12) = &HFF
+                    Hdi_Header(13) = &HFF
+                    Hdi_Header(14) = &HFF
+                    Hdi_Header(15) = &HFF
                 End If
 
                 ' Only byte 17 is set, so a little-endian field starting at byte 16 reads 0x0200 =
                 ' 512 or 0x0100 = 256.
                 If RadioButton_512.Checked = True Then
-                    Hds_Header(17) = &H2
+                    Hdi_Header(17) = &H2
                 Else
-                    Hds_Header(17) = &H1
+                    Hdi_Header(17) = &H1
                 End If
 
                 ' Sectors (1 to 127) and heads (1 to 31) each fit in one byte.
-                Hds_Header(20) = ComboBox_SecCnt.SelectedIndex + 1
-                Hds_Header(24) = ComboBox_HeadNum.SelectedIndex + 1
+                Hdi_Header(20) = ComboBox_SecCnt.SelectedIndex + 1
+                Hdi_Header(24) = ComboBox_HeadNum.SelectedIndex + 1
 
                 ' Three bytes hold the cylinder count. The text box allows at most 5 digits, so
                 ' 99,999 stays below 16,777,216.
-                Hds_Header(28) = Long.Parse(TextBox_CylinderNum.Text) Mod 256
-                Hds_Header(29) = Int(Long.Parse(TextBox_CylinderNum.Text) / 256) Mod 256
-                Hds_Header(30) = Int(Long.Parse(TextBox_CylinderNum.Text) / 65536) Mod 256
+                Hdi_Header(28) = Long.Parse(TextBox_CylinderNum.Text) Mod 256
+                Hdi_Header(29) = Int(Long.Parse(TextBox_CylinderNum.Text) / 256) Mod 256
+                Hdi_Header(30) = Int(Long.Parse(TextBox_CylinderNum.Text) / 65536) Mod 256
             End If
 
 
@@ -132,10 +132,10 @@ Public Class Form1
             Try
                 fs = New System.IO.FileStream(SFD.FileName, IO.FileMode.Create, IO.FileAccess.Write)
                 If RadioButton_pc98.Checked = True Then
-                    ' Only 4096 bytes are written. VB array bounds are inclusive, so Hds_Header
+                    ' Only 4096 bytes are written. VB array bounds are inclusive, so Hdi_Header
                     ' has 4097 elements and the last one is never written. Only .hdi gets this
                     ' header, so .hds files hold the raw sectors alone.
-                    fs.Write(Hds_Header, 0, 4096)
+                    fs.Write(Hdi_Header, 0, 4096)
                 End If
 
                 ' When k is 0 the loop body never runs, so i / k is never evaluated with a zero
