@@ -167,7 +167,7 @@ Public Class Form1
 
                 'ファイルを閉じる
                 If fs IsNot Nothing Then
-                    CType(fs, IDisposable).Dispose()
+                    fs.Dispose()
                 End If
             End Try
 
